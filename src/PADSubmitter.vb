@@ -82,7 +82,7 @@ Public Class PADSubmitter
             Dim oCategories As New Categories
             ' Both lists are read from remote XML on every Proceed. If the categories cannot be
             ' read, the sites are not loaded either.
-            oCategories.ReadXml(New XmlTextReader("http://www.padlisting.example/spt/categories.xml"))
+            oCategories.ReadXml("http://www.padlisting.example/spt/categories.xml")
             Dim category As Categories.categoryRow
             For Each category In oCategories.category
                 With category
@@ -94,7 +94,7 @@ Public Class PADSubmitter
                 Me.cbCategories.MaxDropDownItems = 30
             End If
             Dim oSites As New Sites
-            oSites.ReadXml(New XmlTextReader("http://www.padlisting.example/spt/sites.xml"))
+            oSites.ReadXml("http://www.padlisting.example/spt/sites.xml")
             Dim oSiteNode As Infragistics.Win.UltraWinTree.UltraTreeNode
             Dim site As Sites.siteRow
             For Each site In oSites.site
@@ -210,6 +210,7 @@ Public Class PADSubmitter
                         Dim web_resp As WebResponse = WebReq.GetResponse
                         Dim sr As StreamReader = New StreamReader(web_resp.GetResponseStream)
                         Dim response As String = sr.ReadToEnd
+                        web_resp.Close()
                         ' A site counts as OK only when its Success text appears somewhere in the
                         ' response body. InStr returns 0 when the text is not found.
                         If (InStr(response, site.Success) <> 0) Then

@@ -30,6 +30,7 @@ Public Class PADValidator
             Dim myResponseObject As System.Net.WebResponse = myRequestObject.GetResponse
             Dim myResponseStream As New System.IO.StreamReader(myResponseObject.GetResponseStream)
             Dim sHead As String = myResponseStream.ReadToEnd
+            myResponseObject.Close()
 
             Dim strIN As String
             Dim byteRequest As Byte()
@@ -56,6 +57,7 @@ Public Class PADValidator
             myResponseStream = New System.IO.StreamReader(myResponseObject.GetResponseStream)
             Dim strOut As String
             strOut = myResponseStream.ReadToEnd
+            myResponseObject.Close()
 
             strOut = Mid(strOut, InStr(strOut, "Validation Report for"))
             strOut = Strings.Left(strOut, InStr(strOut, "PAD, PADGen, and PADKit") - 1)
@@ -68,6 +70,7 @@ Public Class PADValidator
             myResponseObject = myRequestObject.GetResponse
             myResponseStream = New System.IO.StreamReader(myResponseObject.GetResponseStream)
             sHead = sHead & myResponseStream.ReadToEnd
+            myResponseObject.Close()
 
             AxDHTMLEdit.DocumentHTML = sHead
         Catch ex As Exception
