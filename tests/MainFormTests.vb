@@ -50,13 +50,14 @@ Public Class MainFormTests
         WithMainForm(
             Sub(form)
                 Dim about As frmAbout = Nothing
+                Dim shown As String = Nothing
                 AnswerDialog(Sub() CType(form.C1MainMenu.Items(0), ToolStripMenuItem).DropDownItems(0).PerformClick(),
                     Sub(dialog)
-                        about = CType(dialog, frmAbout)
-                        Assert.Equal("Software Promotion Toolkit", about.lblProductName.Text)
-                        Assert.Equal("Version 7.0", about.lblVersion.Text)
+                        about = TryCast(dialog, frmAbout)
+                        shown = about.lblProductName.Text & " " & about.lblVersion.Text
                         about.cmdOK.PerformClick()
                     End Sub)
+                Assert.Equal("Software Promotion Toolkit Version 7.0", shown)
                 Assert.False(about.Visible)
             End Sub)
     End Sub

@@ -72,22 +72,31 @@ Friend Module Ui
         Return form.DocumentContainer.ActiveDocument.Controls(0)
     End Function
 
-    ''' <summary>Does the action; the modal window it opens is handed to answer, which closes it.</summary>
+    ''' <summary>
+    ''' Does the action; the first modal window it opens is handed to answer, which closes it. One
+    ''' still open after that fails the test, closed so that it can't leave the test waiting.
+    ''' </summary>
     Friend Sub AnswerDialog(ByVal action As Action, ByVal answer As Action(Of Form))
         Dim answered As Boolean = False
+        Dim leftOpen As Integer = 0
         Dim timer As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler timer.Tick,
             Sub()
-                Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal)
+                Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
                 If dialog Is Nothing Then Exit Sub
-                timer.Stop()
-                answered = True
-                answer(dialog)
+                If answered Then
+                    leftOpen += 1
+                    dialog.Close()
+                Else
+                    answered = True
+                    answer(dialog)
+                End If
             End Sub
         timer.Start()
         action()
         timer.Stop()
         Assert.True(answered, "no dialog opened")
+        Assert.True(leftOpen = 0, "a dialog was left open")
     End Sub
 
     ''' <summary>The text of the message box that the action shows.</summary>
