@@ -10,14 +10,11 @@ Imports System.Runtime.ExceptionServices
 ''' </summary>
 Friend Module Ui
 
-    Friend ReadOnly ServerPort As Integer = StartServer()
-
-    Private Function StartServer() As Integer
+    Sub New()
         Dim port As Integer = FreePort()
         WebServer.Start(port, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sites"))
         WebRequest.DefaultWebProxy = New WebProxy("http://localhost:" & port)
-        Return port
-    End Function
+    End Sub
 
     Friend Function FreePort() As Integer
         Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
