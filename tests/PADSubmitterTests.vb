@@ -125,8 +125,9 @@ Public Class PADSubmitterTests
 
     <Fact>
     Public Sub AnErrorInAHandlerNamesTheFormAndTheMethod()
+        Dim nobody As New Net.WebProxy("http://localhost:" & FreePort())
         Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
-        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://localhost:" & FreePort())
+        Net.WebRequest.DefaultWebProxy = nobody
         Try
             WithMainForm(
                 Sub(form)
