@@ -165,8 +165,12 @@ Public Class PADSubmitter
                 MsgBox("Select download sites you would like to submit your PAD to.", MsgBoxStyle.Exclamation, "No sites selected")
                 Exit Sub
             End If
-            ' Proceed stays disabled until ReportTimer_Tick posts the report.
+            ' Proceed and Submit stay disabled, and the wait cursor shows, until ReportTimer_Tick
+            ' posts the report. Each submission's report starts empty.
             Me.cmdProceed.Enabled = False
+            Me.cmdSubmit.Enabled = False
+            Me.Cursor = Cursors.WaitCursor
+            Me.m_szHTMLReport = ""
             Dim oSubmitThread As New System.Threading.Thread(AddressOf SubmitPAD)
             oSubmitThread.Start()
         Catch ex As Exception
@@ -176,7 +180,7 @@ Public Class PADSubmitter
     End Sub
 
     ''' <summary>
-    ''' Each site's line is appended here as HTML. Nothing shown clears it between submissions.
+    ''' Each site's line is appended here as HTML. cmdSubmit_Click clears it for each submission.
     ''' </summary>
     Private m_szHTMLReport As String
 
@@ -184,21 +188,21 @@ Public Class PADSubmitter
     ''' Runs on the worker thread that cmdSubmit_Click starts. Checked sites are sent one at a time,
     ''' and each request may wait up to 20 seconds, so 20 unresponsive sites can take about 400
     ''' seconds. The outer Finally sets m_bDisplayReport even if the loop throws, so the report is
-    ''' still posted and Proceed is re-enabled.
+    ''' still posted and Proceed and Submit are re-enabled. The form's controls are touched through
+    ''' Me.Invoke, on the thread that made them.
     ''' </summary>
     Private Sub SubmitPAD()
-        Me.Cursor = Cursors.WaitCursor
         Try
             Dim Node As Infragistics.Win.UltraWinTree.UltraTreeNode
             For Each Node In Me.UltraTree.Nodes(0).Nodes
                 If (Node.CheckedState = CheckState.Checked) Then
                     Dim site As Sites.siteRow = CType(Node.Tag, Sites.siteRow)
-                    Node.Text = site.name & " - sending data..."
+                    Me.Invoke(New MethodInvoker(Sub() Node.Text = site.name & " - sending data..."))
                     Dim szSubmissionURL As String = site.Submit
                     ' Both values are URL-encoded. For example, the category "Games & Fun" is sent
                     ' as "Games+%26+Fun", so the & cannot split the query.
-                    szSubmissionURL += "?padurl=" & System.Web.HttpUtility.UrlEncode(Me.txtURL.Text)
-                    szSubmissionURL += "&padcat=" & System.Web.HttpUtility.UrlEncode(Me.cbCategories.Text)
+                    szSubmissionURL += "?padurl=" & System.Web.HttpUtility.UrlEncode(CStr(Me.Invoke(New Func(Of String)(Function() Me.txtURL.Text))))
+                    szSubmissionURL += "&padcat=" & System.Web.HttpUtility.UrlEncode(CStr(Me.Invoke(New Func(Of String)(Function() Me.cbCategories.Text))))
                     szSubmissionURL += "&affiliate_program=&affiliate_vendor_id=&affiliate_product_id="
                     ' get
                     Dim WebReq As System.Net.WebRequest
@@ -206,7 +210,7 @@ Public Class PADSubmitter
                     WebReq.Method = "GET"
                     WebReq.Timeout = 20000
                     Try
-                        Node.Text = site.name & " - receiving response..."
+                        Me.Invoke(New MethodInvoker(Sub() Node.Text = site.name & " - receiving response..."))
                         Dim web_resp As WebResponse = WebReq.GetResponse
                         Dim sr As StreamReader = New StreamReader(web_resp.GetResponseStream)
                         Dim response As String = sr.ReadToEnd
@@ -214,14 +218,14 @@ Public Class PADSubmitter
                         ' A site counts as OK only when its Success text appears somewhere in the
                         ' response body. InStr returns 0 when the text is not found.
                         If (InStr(response, site.Success) <> 0) Then
-                            Node.Text = site.name & " - OK"
+                            Me.Invoke(New MethodInvoker(Sub() Node.Text = site.name & " - OK"))
                             With site
                                 Me.m_szHTMLReport = Me.m_szHTMLReport & .name & " - <A HREF=""http://" & .URL & """>" & .URL & "</A>"
                                 Me.m_szHTMLReport += " - OK"
                                 Me.m_szHTMLReport += "<BR>"
                             End With
                         Else
-                            Node.Text = site.name & " - FAILED"
+                            Me.Invoke(New MethodInvoker(Sub() Node.Text = site.name & " - FAILED"))
                             With site
                                 Me.m_szHTMLReport = Me.m_szHTMLReport & .name & " - <A HREF=""http://" & .URL & """>" & .URL & "</A>"
                                 Me.m_szHTMLReport += " - <B STYLE=""color: Firebrick;"">FAILED</B>"
@@ -229,7 +233,7 @@ Public Class PADSubmitter
                             End With
                         End If
                     Catch Ex As Exception
-                        Node.Text = site.name & " - ERROR"
+                        Me.Invoke(New MethodInvoker(Sub() Node.Text = site.name & " - ERROR"))
                         With site
                             Me.m_szHTMLReport = Me.m_szHTMLReport & .name & " - <A HREF=""http://" & .URL & """>" & .URL & "</A>"
                             Me.m_szHTMLReport += " - <B STYLE=""color: Firebrick;"">ERROR</B>"
@@ -242,6 +246,7 @@ Public Class PADSubmitter
             Next Node
 
         Catch Ex As Exception
+            Me.m_szHTMLReport += "<B STYLE=""color: Firebrick;"">ERROR</B> details: " & Ex.Message & "<BR>"
         Finally
             Me.m_bDisplayReport = True
         End Try
@@ -261,7 +266,7 @@ Public Class PADSubmitter
                 Dim oPostingString As String
                 Dim PostingBytes As Object
                 Dim RequetHeader As Object
-                RequetHeader = "Content-Type: application/x-www-form-urlencoded" & vbLf & vbCr
+                RequetHeader = "Content-Type: application/x-www-form-urlencoded" & vbCrLf
                 oPostingString = "padurl=" & System.Web.HttpUtility.UrlEncode(Me.txtURL.Text)
                 oPostingString = oPostingString & "&padcategory=" & System.Web.HttpUtility.UrlEncode(Me.cbCategories.Text)
                 oPostingString = oPostingString & "&padreport=" & System.Web.HttpUtility.UrlEncode(Me.m_szHTMLReport)
@@ -275,6 +280,7 @@ Public Class PADSubmitter
                 Me.AxWebBrowser.Navigate("http://active.toolmaker.example/padlisting/spt/pad_file_submission_finished.asp?report=", , , PostingBytes, RequetHeader)
                 Me.Cursor = Cursors.Default
                 Me.cmdProceed.Enabled = True
+                Me.cmdSubmit.Enabled = True
             End If
         Catch ex As Exception
         End Try

@@ -21,7 +21,9 @@ Public Class PADValidator
     Private Sub ValidateThread()
         Try
             Dim StringEncoding As New System.Text.ASCIIEncoding
-            Me.Cursor = Cursors.WaitCursor
+            ' This runs on the thread that cmdValidate_Click starts, so the controls are touched
+            ' through Me.Invoke, on the thread that made them.
+            Me.Invoke(New MethodInvoker(Sub() Me.Cursor = Cursors.WaitCursor))
 
             'load header file into string
             Dim myRequestObject As System.Net.WebRequest
@@ -36,7 +38,7 @@ Public Class PADValidator
             Dim byteRequest As Byte()
 
             'create a request body by formatting the request parameters of the form:  
-            strIN = "URL=" & txtURL.Text
+            strIN = "URL=" & System.Web.HttpUtility.UrlEncode(CStr(Me.Invoke(New Func(Of String)(Function() txtURL.Text))))
             byteRequest = StringEncoding.GetBytes(strIN)
 
             'create a request object to post the URL to the PAD validation server
@@ -72,11 +74,11 @@ Public Class PADValidator
             sHead = sHead & myResponseStream.ReadToEnd
             myResponseObject.Close()
 
-            AxDHTMLEdit.DocumentHTML = sHead
+            Me.Invoke(New MethodInvoker(Sub() AxDHTMLEdit.DocumentHTML = sHead))
         Catch ex As Exception
-            AxDHTMLEdit.LoadURL("http://www.vendor.example/spt/pad_file_validation_error.htm")
+            Me.Invoke(New MethodInvoker(Sub() AxDHTMLEdit.LoadURL("http://www.vendor.example/spt/pad_file_validation_error.htm")))
         Finally
-            Me.Cursor = Cursors.Default
+            Me.Invoke(New MethodInvoker(Sub() Me.Cursor = Cursors.Default))
         End Try
     End Sub
 

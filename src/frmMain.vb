@@ -69,7 +69,7 @@ Public Class frmMain
 
                 Case "PAD file creation"
 
-                    Dim v_MyWebBrowser As MyWebBrowser = New MyWebBrowser
+                    Dim v_MyWebBrowser As MyWebBrowser = Nothing
 
                     v_dockControl = Me.FindDocumentInContainer("PAD file creation")
                     ' Only a missing tab gets a new DockControl; an existing one is reused, which
@@ -77,6 +77,7 @@ Public Class frmMain
                     If IsNothing(v_dockControl) Then
 
                         ' there is no document opened for that web page or application
+                        v_MyWebBrowser = New MyWebBrowser
                         v_dockControl = New TD.SandDock.DockControl(v_MyWebBrowser, "PAD file creation")
                         Me.DocumentContainer.AddDocument(v_dockControl)
 
@@ -85,16 +86,15 @@ Public Class frmMain
                     ' to the front.
                     Me.DocumentContainer.ActiveDocument = v_dockControl
 
-                    v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/pad_file_creation.htm")
+                    If Not IsNothing(v_MyWebBrowser) Then v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/pad_file_creation.htm")
 
                 Case "PAD file validation"
-
-                    Dim v_Validator As PADValidator = New PADValidator
 
                     v_dockControl = Me.FindDocumentInContainer("PAD file validation")
                     If IsNothing(v_dockControl) Then
 
                         ' there is no document opened for that web page or application
+                        Dim v_Validator As PADValidator = New PADValidator
                         v_dockControl = New TD.SandDock.DockControl(v_Validator, "PAD file validation")
                         Me.DocumentContainer.AddDocument(v_dockControl)
 
@@ -103,12 +103,11 @@ Public Class frmMain
 
                 Case "Software submission"
 
-                    Dim v_Submitter As PADSubmitter = New PADSubmitter
-
                     v_dockControl = Me.FindDocumentInContainer("Software submission")
                     If IsNothing(v_dockControl) Then
 
                         ' there is no document opened for that web page or application
+                        Dim v_Submitter As PADSubmitter = New PADSubmitter
                         v_dockControl = New TD.SandDock.DockControl(v_Submitter, "Software submission")
                         Me.DocumentContainer.AddDocument(v_dockControl)
 
@@ -144,67 +143,71 @@ Public Class frmMain
 
                 Case "Search engines submission"
 
-                    Dim v_MyWebBrowser As MyWebBrowser = New MyWebBrowser
+                    Dim v_MyWebBrowser As MyWebBrowser = Nothing
 
                     v_dockControl = Me.FindDocumentInContainer("Search engines submission")
                     If IsNothing(v_dockControl) Then
 
                         ' there is no document opened for that web page or application
+                        v_MyWebBrowser = New MyWebBrowser
                         v_dockControl = New TD.SandDock.DockControl(v_MyWebBrowser, "Search engines submission")
                         Me.DocumentContainer.AddDocument(v_dockControl)
 
                     End If
                     Me.DocumentContainer.ActiveDocument = v_dockControl
 
-                    v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/search_engines_submission.htm")
+                    If Not IsNothing(v_MyWebBrowser) Then v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/search_engines_submission.htm")
 
                 Case "Search engines optimization"
 
-                    Dim v_MyWebBrowser As MyWebBrowser = New MyWebBrowser
+                    Dim v_MyWebBrowser As MyWebBrowser = Nothing
 
                     v_dockControl = Me.FindDocumentInContainer("Search engines optimization")
                     If IsNothing(v_dockControl) Then
 
                         ' there is no document opened for that web page or application
+                        v_MyWebBrowser = New MyWebBrowser
                         v_dockControl = New TD.SandDock.DockControl(v_MyWebBrowser, "Search engines optimization")
                         Me.DocumentContainer.AddDocument(v_dockControl)
 
                     End If
                     Me.DocumentContainer.ActiveDocument = v_dockControl
 
-                    v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/seo.htm")
+                    If Not IsNothing(v_MyWebBrowser) Then v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/seo.htm")
 
                 Case "Tracking"
 
-                    Dim v_MyWebBrowser As MyWebBrowser = New MyWebBrowser
+                    Dim v_MyWebBrowser As MyWebBrowser = Nothing
 
                     v_dockControl = Me.FindDocumentInContainer("Tracking")
                     If IsNothing(v_dockControl) Then
 
                         ' there is no document opened for that web page or application
+                        v_MyWebBrowser = New MyWebBrowser
                         v_dockControl = New TD.SandDock.DockControl(v_MyWebBrowser, "Tracking")
                         Me.DocumentContainer.AddDocument(v_dockControl)
 
                     End If
                     Me.DocumentContainer.ActiveDocument = v_dockControl
 
-                    v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/tracking.htm")
+                    If Not IsNothing(v_MyWebBrowser) Then v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/tracking.htm")
 
                 Case "Advertising"
 
-                    Dim v_MyWebBrowser As MyWebBrowser = New MyWebBrowser
+                    Dim v_MyWebBrowser As MyWebBrowser = Nothing
 
                     v_dockControl = Me.FindDocumentInContainer("Advertising")
                     If IsNothing(v_dockControl) Then
 
                         ' there is no document opened for that web page or application
+                        v_MyWebBrowser = New MyWebBrowser
                         v_dockControl = New TD.SandDock.DockControl(v_MyWebBrowser, "Advertising")
                         Me.DocumentContainer.AddDocument(v_dockControl)
 
                     End If
                     Me.DocumentContainer.ActiveDocument = v_dockControl
 
-                    v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/advertising.htm")
+                    If Not IsNothing(v_MyWebBrowser) Then v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/advertising.htm")
 
             End Select
 
@@ -226,66 +229,62 @@ Public Class frmMain
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim v_dockControl As TD.SandDock.DockControl
-            Dim v_MyWebBrowser As MyWebBrowser
+            Dim v_MyWebBrowser As MyWebBrowser = Nothing
 
             Select Case e.Button.Text
 
                 Case "Software Promotion Services"
 
-                    v_MyWebBrowser = New MyWebBrowser
-
                     v_dockControl = Me.FindDocumentInContainer("Software Promotion Services")
                     If IsNothing(v_dockControl) Then
 
                         ' there is no document opened for that web page or application
+                        v_MyWebBrowser = New MyWebBrowser
                         v_dockControl = New TD.SandDock.DockControl(v_MyWebBrowser, "Software Promotion Services")
                         Me.DocumentContainer.AddDocument(v_dockControl)
 
                     End If
                     Me.DocumentContainer.ActiveDocument = v_dockControl
 
-                    v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/software_promotion_services.htm")
+                    If Not IsNothing(v_MyWebBrowser) Then v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/software_promotion_services.htm")
 
                 Case "Website Promotion Services"
-
-                    v_MyWebBrowser = New MyWebBrowser
 
                     v_dockControl = Me.FindDocumentInContainer("Website Promotion Services")
                     If IsNothing(v_dockControl) Then
 
                         ' there is no document opened for that web page or application
+                        v_MyWebBrowser = New MyWebBrowser
                         v_dockControl = New TD.SandDock.DockControl(v_MyWebBrowser, "Website Promotion Services")
                         Me.DocumentContainer.AddDocument(v_dockControl)
 
                     End If
                     Me.DocumentContainer.ActiveDocument = v_dockControl
 
-                    v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/website_promotion_services.htm")
+                    If Not IsNothing(v_MyWebBrowser) Then v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/website_promotion_services.htm")
 
                 Case "Hosting Services"
-
-                    v_MyWebBrowser = New MyWebBrowser
 
                     v_dockControl = Me.FindDocumentInContainer("Hosting Services")
                     If IsNothing(v_dockControl) Then
 
                         ' there is no document opened for that web page or application
+                        v_MyWebBrowser = New MyWebBrowser
                         v_dockControl = New TD.SandDock.DockControl(v_MyWebBrowser, "Hosting Services")
                         Me.DocumentContainer.AddDocument(v_dockControl)
 
                     End If
                     Me.DocumentContainer.ActiveDocument = v_dockControl
 
-                    v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/hosting_services.htm")
+                    If Not IsNothing(v_MyWebBrowser) Then v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/hosting_services.htm")
 
                 Case "Software Registration Services"
-
-                    v_MyWebBrowser = New MyWebBrowser
 
                     v_dockControl = Me.FindDocumentInContainer("Software Registration Services")
                     If IsNothing(v_dockControl) Then
 
                         ' there is no document opened for that web page or application
+                        v_MyWebBrowser = New MyWebBrowser
                         v_dockControl = New TD.SandDock.DockControl(v_MyWebBrowser, "Software Registration Services")
                         Me.DocumentContainer.AddDocument(v_dockControl)
 
@@ -294,23 +293,22 @@ Public Class frmMain
 
                     ' The page name differs from the button text; only the Case label has to match
                     ' the designer.
-                    v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/shareware_registration_services.htm")
+                    If Not IsNothing(v_MyWebBrowser) Then v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/shareware_registration_services.htm")
 
                 Case "Website Templates"
-
-                    v_MyWebBrowser = New MyWebBrowser
 
                     v_dockControl = Me.FindDocumentInContainer("Website Templates")
                     If IsNothing(v_dockControl) Then
 
                         ' there is no document opened for that web page or application
+                        v_MyWebBrowser = New MyWebBrowser
                         v_dockControl = New TD.SandDock.DockControl(v_MyWebBrowser, "Website Templates")
                         Me.DocumentContainer.AddDocument(v_dockControl)
 
                     End If
                     Me.DocumentContainer.ActiveDocument = v_dockControl
 
-                    v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/templates.htm")
+                    If Not IsNothing(v_MyWebBrowser) Then v_MyWebBrowser.AxWebBrowser.Navigate(WEBSITE_ROOT & "/spt/templates.htm")
 
             End Select
 

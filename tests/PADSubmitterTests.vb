@@ -111,6 +111,9 @@ Public Class PADSubmitterTests
                 Assert.Contains("Download One - <A HREF=""http://www.download-one.example"">www.download-one.example</A> - OK<BR>", page)
                 Assert.Contains(">ERROR</B><BR>details: ", page)
                 Assert.True(submitter.cmdProceed.Enabled)
+                ' A second submission posts its own report, not the first one's lines as well.
+                submitter.AxWebBrowser.Text = ""
+                Assert.Equal(page, Submit(form, PadUrl("mypad.xml#v7"), "Games & Entertainment::Puzzle").AxWebBrowser.Text)
             End Sub)
     End Sub
 

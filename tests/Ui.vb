@@ -11,6 +11,8 @@ Imports System.Runtime.ExceptionServices
 Friend Module Ui
 
     Sub New()
+        ' As on Windows under a debugger: a control touched off its own thread throws.
+        Control.CheckForIllegalCrossThreadCalls = True
         Dim port As Integer = FreePort()
         WebServer.Start(port, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sites"))
         WebRequest.DefaultWebProxy = New WebProxy("http://localhost:" & port)

@@ -20,13 +20,8 @@ Namespace AxStandIn
 
         Public Property OcxState As AxHost.State
 
-        ''' <summary>Shows the document; safe to call from any thread.</summary>
         Protected Sub ShowDocument(ByVal html As String)
-            If Me.InvokeRequired Then
-                Me.Invoke(New Action(Of String)(AddressOf ShowDocument), html)
-            Else
-                Me.Text = html
-            End If
+            Me.Text = html
         End Sub
 
         ''' <summary>A GET of the URL, or a POST of postData with the headers' lines when it is given.</summary>

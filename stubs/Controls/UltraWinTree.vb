@@ -1,7 +1,6 @@
 ' Stand-in for the Infragistics.Win.UltraWinTree tree control: the members that PADSubmitter
 ' calls. Each node shows a check box with three states; clicking the box toggles it, and any change
-' of state raises AfterCheck unless the events are turned off. A node's Text may be set from any
-' thread: it is handed to the tree's thread.
+' of state raises AfterCheck unless the events are turned off.
 Imports System.ComponentModel
 
 Namespace Infragistics.Win
@@ -101,23 +100,6 @@ Namespace Infragistics.Win.UltraWinTree
                 Return New UltraTreeNodesCollection(MyBase.Nodes)
             End Get
         End Property
-
-        Public Shadows Property Text As String
-            Get
-                Return MyBase.Text
-            End Get
-            Set(ByVal value As String)
-                If Me.TreeView IsNot Nothing AndAlso Me.TreeView.InvokeRequired Then
-                    Me.TreeView.Invoke(New Action(Of String)(AddressOf SetText), value)
-                Else
-                    SetText(value)
-                End If
-            End Set
-        End Property
-
-        Private Sub SetText(ByVal value As String)
-            MyBase.Text = value
-        End Sub
 
         ''' <summary>The glyph shown is the image of that index: unchecked, checked, indeterminate.</summary>
         Public Property CheckedState As CheckState
