@@ -20,10 +20,6 @@ Namespace AxStandIn
 
         Public Property OcxState As AxHost.State
 
-        Protected Sub ShowDocument(ByVal html As String)
-            Me.Text = html
-        End Sub
-
         ''' <summary>A GET of the URL, or a POST of postData with the headers' lines when it is given.</summary>
         Protected Shared Function Request(ByVal url As String, Optional ByVal postData As Byte() = Nothing, Optional ByVal headers As String = "") As String
             Using client As New WebClient
@@ -55,7 +51,7 @@ Namespace AxSHDocVw
         Inherits AxStandIn.HtmlView
 
         Public Sub Navigate(ByVal URL As String, Optional ByVal Flags As Object = Nothing, Optional ByVal TargetFrameName As Object = Nothing, Optional ByVal PostData As Object = Nothing, Optional ByVal Headers As Object = Nothing)
-            ShowDocument(Request(URL, CType(PostData, Byte()), CStr(Headers)))
+            Me.Text = Request(URL, CType(PostData, Byte()), CStr(Headers))
         End Sub
     End Class
 
@@ -71,12 +67,12 @@ Namespace AxDHTMLEDLib
                 Return Me.Text
             End Get
             Set(ByVal value As String)
-                ShowDocument(value)
+                Me.Text = value
             End Set
         End Property
 
         Public Sub LoadURL(ByVal url As String)
-            ShowDocument(Request(url))
+            Me.Text = Request(url)
         End Sub
     End Class
 
