@@ -37,7 +37,7 @@ Partial Class frmMain
     Friend WithEvents NavigationPane_SoftwarePromotion As TD.Eyefinder.NavigationPane
     Friend WithEvents OutlookBar_SoftwarePromotion As OutlookBar.OutlookBar
     Friend WithEvents NavigationPane_WebsitePromotion As TD.Eyefinder.NavigationPane
-    Friend WithEvents OutlookBarCategory_SoftwarePormotion As OutlookBar.OutlookBarCategory
+    Friend WithEvents OutlookBarCategory_SoftwarePromotion As OutlookBar.OutlookBarCategory
     Friend WithEvents OutlookBar_MarketingServices As OutlookBar.OutlookBar
     Friend WithEvents ImageList As System.Windows.Forms.ImageList
     Friend WithEvents obcmd_SoftwarePromotion_PADFileCreation As OutlookBar.OutlookBarButton
@@ -68,7 +68,7 @@ Partial Class frmMain
         Me.NavigationBar_Toolbox = New TD.Eyefinder.NavigationBar
         Me.NavigationPane_SoftwarePromotion = New TD.Eyefinder.NavigationPane
         Me.OutlookBar_SoftwarePromotion = New OutlookBar.OutlookBar
-        Me.OutlookBarCategory_SoftwarePormotion = New OutlookBar.OutlookBarCategory
+        Me.OutlookBarCategory_SoftwarePromotion = New OutlookBar.OutlookBarCategory
         Me.obcmd_SoftwarePromotion_PADFileCreation = New OutlookBar.OutlookBarButton
         Me.obcmd_SoftwarePromotion_PADFileValidation = New OutlookBar.OutlookBarButton
         Me.obcmd_SoftwarePromotion_SoftwareSubmission = New OutlookBar.OutlookBarButton
@@ -172,7 +172,7 @@ Partial Class frmMain
         'OutlookBar_SoftwarePromotion
         '
         Me.OutlookBar_SoftwarePromotion.BackColor = System.Drawing.SystemColors.Window
-        Me.OutlookBar_SoftwarePromotion.Categories.Add(Me.OutlookBarCategory_SoftwarePormotion)
+        Me.OutlookBar_SoftwarePromotion.Categories.Add(Me.OutlookBarCategory_SoftwarePromotion)
         Me.OutlookBar_SoftwarePromotion.CategoryHeight = 20
         Me.OutlookBar_SoftwarePromotion.Cursor = System.Windows.Forms.Cursors.Hand
         Me.OutlookBar_SoftwarePromotion.Dock = System.Windows.Forms.DockStyle.Fill
@@ -181,17 +181,17 @@ Partial Class frmMain
         Me.OutlookBar_SoftwarePromotion.ImageList = Me.ImageList
         Me.OutlookBar_SoftwarePromotion.Location = New System.Drawing.Point(0, 0)
         Me.OutlookBar_SoftwarePromotion.Name = "OutlookBar_SoftwarePromotion"
-        Me.OutlookBar_SoftwarePromotion.SelectedCategory = Me.OutlookBarCategory_SoftwarePormotion
+        Me.OutlookBar_SoftwarePromotion.SelectedCategory = Me.OutlookBarCategory_SoftwarePromotion
         Me.OutlookBar_SoftwarePromotion.Size = New System.Drawing.Size(248, 498)
         Me.OutlookBar_SoftwarePromotion.TabIndex = 0
         '
-        'OutlookBarCategory_SoftwarePormotion
+        'OutlookBarCategory_SoftwarePromotion
         '
-        Me.OutlookBarCategory_SoftwarePormotion.Buttons.Add(Me.obcmd_SoftwarePromotion_PADFileCreation)
-        Me.OutlookBarCategory_SoftwarePormotion.Buttons.Add(Me.obcmd_SoftwarePromotion_PADFileValidation)
-        Me.OutlookBarCategory_SoftwarePormotion.Buttons.Add(Me.obcmd_SoftwarePromotion_SoftwareSubmission)
-        Me.OutlookBarCategory_SoftwarePormotion.HighlightType = OutlookBar.ButtonHighlightType.BorderWithGradient
-        Me.OutlookBarCategory_SoftwarePormotion.Text = ""
+        Me.OutlookBarCategory_SoftwarePromotion.Buttons.Add(Me.obcmd_SoftwarePromotion_PADFileCreation)
+        Me.OutlookBarCategory_SoftwarePromotion.Buttons.Add(Me.obcmd_SoftwarePromotion_PADFileValidation)
+        Me.OutlookBarCategory_SoftwarePromotion.Buttons.Add(Me.obcmd_SoftwarePromotion_SoftwareSubmission)
+        Me.OutlookBarCategory_SoftwarePromotion.HighlightType = OutlookBar.ButtonHighlightType.BorderWithGradient
+        Me.OutlookBarCategory_SoftwarePromotion.Text = ""
         '
         'obcmd_SoftwarePromotion_PADFileCreation
         '
