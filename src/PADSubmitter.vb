@@ -265,8 +265,8 @@ Public Class PADSubmitter
                 Me.m_bDisplayReport = False
                 Dim oPostingString As String
                 Dim PostingBytes As Object
-                Dim RequetHeader As Object
-                RequetHeader = "Content-Type: application/x-www-form-urlencoded" & vbCrLf
+                Dim RequestHeader As Object
+                RequestHeader = "Content-Type: application/x-www-form-urlencoded" & vbCrLf
                 oPostingString = "padurl=" & System.Web.HttpUtility.UrlEncode(Me.txtURL.Text)
                 oPostingString = oPostingString & "&padcategory=" & System.Web.HttpUtility.UrlEncode(Me.cbCategories.Text)
                 oPostingString = oPostingString & "&padreport=" & System.Web.HttpUtility.UrlEncode(Me.m_szHTMLReport)
@@ -277,7 +277,7 @@ Public Class PADSubmitter
                 Me.pnlFreeSubmission.Visible = False
                 Me.gbDescription.Visible = True
 
-                Me.AxWebBrowser.Navigate("http://active.toolmaker.example/padlisting/spt/pad_file_submission_finished.asp?report=", , , PostingBytes, RequetHeader)
+                Me.AxWebBrowser.Navigate("http://active.toolmaker.example/padlisting/spt/pad_file_submission_finished.asp?report=", , , PostingBytes, RequestHeader)
                 Me.Cursor = Cursors.Default
                 Me.cmdProceed.Enabled = True
                 Me.cmdSubmit.Enabled = True
