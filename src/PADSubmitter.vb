@@ -28,7 +28,7 @@ Public Class PADSubmitter
     ''' <summary>
     ''' This is called directly from cmdProceed_Click, so it runs on the UI thread.
     ''' </summary>
-    Private Sub ProceedThread()
+    Private Sub Proceed()
         Try
             If (Me.rbSubmissionType_Advanced.Checked = True) Then
                 Me.Cursor = Cursors.WaitCursor
@@ -54,7 +54,7 @@ Public Class PADSubmitter
 
     Private Sub cmdProceed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdProceed.Click
         Try
-            ProceedThread()
+            Proceed()
         Catch ex As Exception
             ErrorHandlerHelper.RaiseError(Me.Name, "cmdProceed_Click", "", "")
             Exit Sub
